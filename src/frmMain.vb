@@ -108,7 +108,7 @@ Public Class frmMain
 
                     intWLine = intWLine + 1
 
-                    If intWLine > 30 Then
+                    If intWLine > intSyohoLine Then
                         '1ページ最大行に到達
 
                         .Page.End()
@@ -234,7 +234,7 @@ Public Class frmMain
 
                         intWLine = intWLine + 1
 
-                        If intWLine > 30 Then
+                        If intWLine > intSyohoLine Then
                             '1ページ最大行に到達
 
                             .Page.End()
@@ -628,8 +628,6 @@ Public Class frmMain
 
                         strWDoctorCode = .Rows(intWRow).Cells(8).Value.ToString.Trim
 
-                        strWDayOrUserMark = .Rows(intWRow).Cells(6).Value.ToString.Trim
-
                         If strWSTRECD = .Rows(intWRow).Cells(1).Value Then
 
                             strSyohoData1(intSyohoDataCount) = ""
@@ -666,6 +664,8 @@ Public Class frmMain
                             strSyohoData4(intSyohoDataCount) = ""
 
                         End If
+
+                        strWDayOrUserMark = .Rows(intWRow).Cells(6).Value.ToString.Trim
 
                     Next
 

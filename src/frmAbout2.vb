@@ -1,0 +1,15 @@
+Public Class frmAbout2
+
+    Private Sub frmAbout2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+
+        lblProductName.Text = My.Application.Info.ProductName
+        lblVersion.Text = "バージョン " & My.Application.Info.Version.ToString
+        lblCopyright.Text = My.Application.Info.Copyright
+
+    End Sub
+
+    Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
+        Me.Close()
+    End Sub
+
+End Class
