@@ -33,6 +33,7 @@ Public Class MainTests
             f.cmbSByoto.Text = "02-西病棟"
             f.cmdSearch.PerformClick()
             Assert.Equal({"00003"}, Column(f.dgvData, 0))
+            Assert.Equal({"アムロジピン錠５ｍｇ"}, Column(f.dgvData2, 3))
 
             ' No rows leave the reader open; the next search must still run.
             f.cmbSByoto.Text = ""
@@ -66,17 +67,36 @@ Public Class MainTests
     <Fact>
     Public Sub Name_search_fills_the_patient_number_and_searches()
         Using f = StartMain()
+            Answering(Sub() f.cmdName.PerformClick(), Press("キャンセル"))
+            Assert.Equal("", f.txtSCode.Text)
+            Assert.Empty(Column(f.dgvData, 0))
+
+            Dim found As String() = Nothing
             Answering(Sub() f.cmdName.PerformClick(),
                       Sub(d)
                           Dim s = CType(d, frmPatientSearchORCA)
-                          s.txtName.Text = "タナカ"
+                          s.txtName.Text = "ヤマ"
                           s.cmdSearch.PerformClick()
+                          found = Column(s.dgvPatient, 1)
+                          s.dgvPatient.CurrentCell = s.dgvPatient.Rows(0).Cells(0)
                           Press("選択")(d)
                       End Sub)
 
-            Assert.Equal("00003", f.txtSCode.Text)
-            Assert.Equal({"00003"}, Column(f.dgvData, 0))
-            Assert.Equal({"アムロジピン錠５ｍｇ"}, Column(f.dgvData2, 3))
+            Assert.Equal({"山田 太郎", "山本 美紀"}, found)
+            Assert.Equal("00001", f.txtSCode.Text)
+            Assert.Equal({"00001"}, Column(f.dgvData, 0))
+            Assert.Equal(5, f.dgvData2.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Name_search_with_an_empty_box_runs_no_query()
+        Using f = StartMain(), s As New frmPatientSearchORCA
+            s.Show()
+            NpgsqlCmd.CommandText = ""
+            Dim shown = Answering(Sub() s.cmdSearch.PerformClick(), Press("OK"))
+            Assert.Equal({"氏名またはカナを入力して下さい。"}, shown)
+            Assert.Equal("", NpgsqlCmd.CommandText)
         End Using
     End Sub
 
