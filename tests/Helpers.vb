@@ -32,9 +32,15 @@ Module Helpers
         Return shown
     End Function
 
-    ''' <summary>An answer that presses the button whose text begins with the given text.</summary>
+    ''' <summary>
+    ''' An answer that presses the button whose text begins with the given text, or closes a form
+    ''' that has none.
+    ''' </summary>
     Function Press(ByVal text As String) As Action(Of Form)
-        Return Sub(f) f.BeginInvoke(Sub() FindButton(f, text).PerformClick())
+        Return Sub(f) f.BeginInvoke(Sub()
+                                        Dim b = FindButton(f, text)
+                                        If b Is Nothing Then f.Close() Else b.PerformClick()
+                                    End Sub)
     End Function
 
     Private Function FindButton(ByVal parent As Control, ByVal text As String) As Button

@@ -1,5 +1,3 @@
-Imports System.Runtime.CompilerServices
-
 ''' <summary>The version check against pages on this machine.</summary>
 Public Class UpdateTests
 
@@ -9,7 +7,7 @@ Public Class UpdateTests
         Return New Uri(path).AbsoluteUri
     End Function
 
-    Private Function StubPage(<CallerFilePath> Optional source As String = "") As String
+    Private Function StubPage(<Runtime.CompilerServices.CallerFilePath> Optional source As String = "") As String
         Return New Uri(IO.Path.Combine(IO.Path.GetDirectoryName(source), "..", "stubs", "update", "ORCA_NyuinSyoho_Print.html")).AbsoluteUri
     End Function
 
@@ -24,7 +22,7 @@ Public Class UpdateTests
 
     <Fact>
     Public Sub The_programs_own_version_is_the_newest()
-        strUpdateURL = Page("1.0.0")
+        strUpdateURL = Page(GetType(frmMain).Assembly.GetName().Version.ToString)
         Dim ret As Integer = -1
         Dim shown = Answering(Sub() ret = Auto_Update(), Press("OK"))
         Assert.Equal(0, ret)

@@ -10,5 +10,7 @@ runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.co
 # A fresh home: the trial's first start is recorded in the user's settings.
 home=$(mktemp -d)
 set -o pipefail
-HOME=$home LANG=ja_JP.UTF-8 MONO_IOMAP=all timeout 900 xvfb-run -a mono "$runner" tests/bin/Debug/net48/Tests.dll -parallel none -noshadow | tee "$home/out.txt"
+rc=0
+HOME=$home LANG=ja_JP.UTF-8 MONO_IOMAP=all timeout 900 xvfb-run -a mono "$runner" tests/bin/Debug/net48/Tests.dll -parallel none -noshadow | tee "$home/out.txt" || rc=$?
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/echo "$((\1-\2-\3-\4)) passed, $((\2+\3)) failed, \4 skipped"/p' "$home/out.txt" | sh
+exit $rc
