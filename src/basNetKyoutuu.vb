@@ -37,27 +37,47 @@ Module basNetKyoutuu
     Public strORCADoctorCode(), strORCADoctorName() As String
 
     ''' <summary>
+    ''' Finds a key of an ini section in the file's lines, names case-insensitive: returns its line's
+    ''' index, or -1. intInsert is the line after the section's last non-blank line, or -1 when the
+    ''' section is missing.
+    ''' </summary>
+    Private Function Find_Ini_Key(ByVal lstLines As List(Of String), ByVal strSection As String, ByVal strKey As String, ByRef intInsert As Integer) As Integer
+
+        Dim strWSection As String = ""
+
+        intInsert = -1
+        For i As Integer = 0 To lstLines.Count - 1
+            Dim strWLine As String = lstLines(i).Trim
+            If strWLine.StartsWith("[") AndAlso strWLine.EndsWith("]") Then
+                strWSection = strWLine.Substring(1, strWLine.Length - 2).Trim
+                If String.Compare(strWSection, strSection, True) = 0 Then intInsert = i + 1
+            ElseIf String.Compare(strWSection, strSection, True) = 0 Then
+                If strWLine.IndexOf("=") > 0 AndAlso String.Compare(strWLine.Substring(0, strWLine.IndexOf("=")).Trim, strKey, True) = 0 Then Return i
+                If strWLine.Length > 0 Then intInsert = i + 1
+            End If
+        Next
+        Return -1
+
+    End Function
+
+    Private Function Read_Ini_Lines(ByVal strFile As String) As List(Of String)
+        If IO.File.Exists(strFile) Then Return IO.File.ReadAllLines(strFile, System.Text.Encoding.UTF8).ToList
+        Return New List(Of String)
+    End Function
+
+    ''' <summary>
     ''' Reads a key of an ini file: a missing file, section or key gives the default, a blank value
     ''' an empty string. The value is cut to nSize - 1 characters; returns the length copied.
     ''' </summary>
     Public Function GetPrivateProfileString(ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String, _
                                             ByVal lpReturnedString As System.Text.StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
 
+        Dim lstWLines As List(Of String) = Read_Ini_Lines(lpFileName)
+        Dim intWInsert As Integer
+        Dim intWKey As Integer = Find_Ini_Key(lstWLines, lpAppName, lpKeyName, intWInsert)
         Dim strWValue As String = lpDefault
-        Dim strWSection As String = ""
 
-        If IO.File.Exists(lpFileName) Then
-            For Each strWLine As String In IO.File.ReadAllLines(lpFileName, System.Text.Encoding.UTF8)
-                strWLine = strWLine.Trim
-                If strWLine.StartsWith("[") AndAlso strWLine.EndsWith("]") Then
-                    strWSection = strWLine.Substring(1, strWLine.Length - 2).Trim
-                ElseIf String.Compare(strWSection, lpAppName, True) = 0 AndAlso strWLine.IndexOf("=") > 0 AndAlso _
-                       String.Compare(strWLine.Substring(0, strWLine.IndexOf("=")).Trim, lpKeyName, True) = 0 Then
-                    strWValue = strWLine.Substring(strWLine.IndexOf("=") + 1).Trim
-                    Exit For
-                End If
-            Next
-        End If
+        If intWKey >= 0 Then strWValue = lstWLines(intWKey).Substring(lstWLines(intWKey).IndexOf("=") + 1).Trim
 
         If strWValue.Length > nSize - 1 Then strWValue = strWValue.Substring(0, nSize - 1)
         lpReturnedString.Length = 0
@@ -73,32 +93,17 @@ Module basNetKyoutuu
     ''' </summary>
     Public Function WritePrivateProfileString(ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
 
-        Dim lstWLines As New List(Of String)
-        Dim strWSection As String = ""
-        Dim intWInsert As Integer = -1
+        Dim lstWLines As List(Of String) = Read_Ini_Lines(lpFileName)
+        Dim intWInsert As Integer
+        Dim intWKey As Integer = Find_Ini_Key(lstWLines, lpAppName, lpKeyName, intWInsert)
 
-        If IO.File.Exists(lpFileName) Then lstWLines.AddRange(IO.File.ReadAllLines(lpFileName, System.Text.Encoding.UTF8))
-
-        For i As Integer = 0 To lstWLines.Count - 1
-            Dim strWLine As String = lstWLines(i).Trim
-            If strWLine.StartsWith("[") AndAlso strWLine.EndsWith("]") Then
-                strWSection = strWLine.Substring(1, strWLine.Length - 2).Trim
-                If String.Compare(strWSection, lpAppName, True) = 0 Then intWInsert = i + 1
-            ElseIf String.Compare(strWSection, lpAppName, True) = 0 Then
-                If strWLine.IndexOf("=") > 0 AndAlso String.Compare(strWLine.Substring(0, strWLine.IndexOf("=")).Trim, lpKeyName, True) = 0 Then
-                    lstWLines(i) = lpKeyName & "=" & lpString
-                    intWInsert = -2
-                    Exit For
-                End If
-                If strWLine.Length > 0 Then intWInsert = i + 1
-            End If
-        Next
-
-        If intWInsert = -1 Then
-            lstWLines.Add("[" & lpAppName & "]")
-            lstWLines.Add(lpKeyName & "=" & lpString)
+        If intWKey >= 0 Then
+            lstWLines(intWKey) = lpKeyName & "=" & lpString
         ElseIf intWInsert >= 0 Then
             lstWLines.Insert(intWInsert, lpKeyName & "=" & lpString)
+        Else
+            lstWLines.Add("[" & lpAppName & "]")
+            lstWLines.Add(lpKeyName & "=" & lpString)
         End If
 
         IO.File.WriteAllLines(lpFileName, lstWLines, System.Text.Encoding.UTF8)
