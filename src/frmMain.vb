@@ -77,8 +77,10 @@ Public Class frmMain
                 strPrintData(7) = .Rows(intWRowIndex).Cells(5).Value.ToString.Trim   '病棟
                 strPrintData(8) = .Rows(intWRowIndex).Cells(6).Value.ToString.Trim   '病室
                 strPrintData(9) = txtSDay1.Text  '対象日
+                strWPTID = .Rows(intWRowIndex).Cells(7).Value.ToString.Trim   'PTID
             End With
 
+            intRet = Create_SQL_Data_Show()
             '処方箋のDataを作成する
 
             intRet = Set_One_Data()
@@ -137,7 +139,7 @@ Public Class frmMain
             End With
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "エラー発生", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
         Cursor.Current = Cursors.Default
@@ -268,7 +270,8 @@ Public Class frmMain
             intWSearch = 0
 
         Catch ex As Exception
-
+            intWSearch = 0
+            MessageBox.Show(ex.Message, "エラー発生", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
         Cursor.Current = Cursors.Default

@@ -10,10 +10,13 @@ Public Class frmOption
     ''' <summary>
     ''' Copies every field into the shared settings, calls Put_Sys, then closes. The index used for
     ''' each box must match the one in frmOption_Load, or values come back in the wrong box.
+    ''' A line count that is no whole number is refused with a message before anything is copied.
     ''' </summary>
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
 
         Dim iRet As Integer = 0
+
+        If Not Integer.TryParse(txtSyohoLine.Text, iRet) Then MessageBox.Show("処方データ行数を数字で入力して下さい。", "オプション", MessageBoxButtons.OK, MessageBoxIcon.Exclamation) : Exit Sub
 
         strPrinterName = cmbPrinter.Text
 
@@ -33,8 +36,7 @@ Public Class frmOption
         strPrintDataCell(13) = txtCell13.Text
         strPrintDataCell(14) = txtCell14.Text
 
-        ' Integer.Parse throws on empty or non-numeric text. The cell values above are then
-        ' already assigned, but the lines below, Put_Sys and Close do not run.
+        ' The line count was checked at the top, so Integer.Parse takes it.
         intSyohoLine = Integer.Parse(txtSyohoLine.Text)
 
         ' Each from-unit at index n pairs with the to-unit at the same n in strTaniConvert2, so

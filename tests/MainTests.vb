@@ -140,7 +140,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub Printing_all_asks_first_and_previews_a_page_a_patient()
+    Public Sub Printing_all_asks_first_previews_a_page_a_patient_and_keeps_the_chosen_row()
         Using f = StartMain()
             f.cmdSearch.PerformClick()
             f.chkPrevew.Checked = True
@@ -160,11 +160,31 @@ Public Class MainTests
             Dim patients = report.Split({vbCrLf, vbLf}, StringSplitOptions.None).Where(Function(l) l.StartsWith("F3" & vbTab))
             Assert.Equal({"F3" & vbTab & "00002", "F3" & vbTab & "00003", "F3" & vbTab & "00001"}, patients.ToArray)
             Assert.Contains("page 3" & vbTab & "syoho", report)
+
+            ' The chosen row is still the first patient: printing it prints that patient's drugs.
+            f.chkPrevew.Checked = False
+            f.cmdPrint.PerformClick()
+            Assert.Contains("F3 00002", PrintedPages()(0))
+            Assert.Contains("B10 酸化マグネシウム細粒", PrintedPages()(0))
         End Using
     End Sub
 
     <Fact>
-    Public Sub Options_are_saved_and_loaded_back_and_cancel_keeps_them()
+    Public Sub A_print_that_fails_says_why_and_rows_still_show_their_prescriptions()
+        Using f = StartMain()
+            f.cmdSearch.PerformClick()
+            strPrintDataCell(11) = "AX"
+            Dim shown = Answering(Sub() f.cmdPrint.PerformClick(), Press("OK"))
+            shown.AddRange(Answering(Sub() f.cmdPrintALL.PerformClick(), Press("Yes"), Press("OK")))
+            Assert.Equal(3, shown.Count)
+
+            f.dgvData.CurrentCell = f.dgvData.Rows(2).Cells(0)
+            Assert.Equal("ロキソプロフェン錠６０ｍｇ", Column(f.dgvData2, 3)(0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Options_are_saved_and_loaded_back_and_cancel_or_a_bad_line_count_keeps_them()
         Using f = StartMain()
             Answering(Sub() f.mnuToolOption.PerformClick(),
                       Sub(d)
@@ -180,6 +200,16 @@ Public Class MainTests
                           CType(d, frmOption).txtSyohoLine.Text = "20"
                           Press("キャンセル")(d)
                       End Sub)
+
+            ' A line count that is no whole number saves nothing.
+            Using o As New frmOption
+                o.Show()
+                o.txtCell01.Text = "Z9"
+                o.txtSyohoLine.Text = ""
+                Dim shown = Answering(Sub() o.cmdSave.PerformClick(), Press("OK"))
+                Assert.Equal({"処方データ行数を数字で入力して下さい。"}, shown)
+                Assert.Equal("G3", strPrintDataCell(1))
+            End Using
 
             intSyohoLine = 0
             strPrintDataCell(1) = ""
