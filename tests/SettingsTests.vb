@@ -2,7 +2,7 @@
 Public Class SettingsTests
 
     <Fact>
-    Public Sub First_start_asks_for_the_ORCA_settings_saves_them_and_connects_with_them()
+    Public Sub First_start_asks_for_the_ORCA_settings_saves_them_and_connects_with_them_and_a_bad_digit_count_saves_nothing()
         IO.File.Delete(IniFile())
         Dim f As New frmMain
         Dim asked = Answering(Sub() f.Show(), Press("試用"), Press("OK"),
@@ -21,6 +21,15 @@ Public Class SettingsTests
         Get_Sys_ORCA2()
         Assert.Equal({"127.0.0.1", "5432", "orca", "orca", "orca"}, {strORCAIPAddress, strORCAPort, strORCADBName, strORCAUser, strORCAPassword})
         Assert.Equal(5, intORCAKanjyaKeta)
+
+        ' A digit count that is no whole number saves nothing.
+        Using s As New frmORCASetting2_2
+            s.Show()
+            s.txtIPAddress.Text = "orca-server"
+            s.txtKanjyaKeta.Text = ""
+            Assert.Equal({"患者番号の桁数を数字で入力して下さい。"}, Answering(Sub() s.cmdSave.PerformClick(), Press("OK")))
+            Assert.Equal("127.0.0.1", strORCAIPAddress)
+        End Using
     End Sub
 
     <Fact>
