@@ -305,7 +305,7 @@ Module basNetKyoutuu
 
     End Function
 
-    Private Function Get_IniFileName() As String
+    Friend Function Get_IniFileName() As String
         Return Get_AppPath() & "\" & Get_AppExeName2() & ".ini"
     End Function
 

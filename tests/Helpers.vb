@@ -1,11 +1,6 @@
 ''' <summary>Starts the program's forms as a user would and answers the dialogs they open.</summary>
 Module Helpers
 
-    ''' <summary>The ini file that Get_Sys and Get_Sys_ORCA2 read: beside the running program.</summary>
-    Function IniFile() As String
-        Return Get_AppPath() & "\" & Get_AppExeName2() & ".ini"
-    End Function
-
     ''' <summary>
     ''' Runs act; each modal form that opens meanwhile (a dialog or a message box) is handed to the
     ''' next answer, and one past the answers is closed. Returns the text of each message box shown.
@@ -57,7 +52,7 @@ Module Helpers
     ''' it: the trial dialog answered with 試用, the stand-in database connected, the sample day set.
     ''' </summary>
     Function StartMain() As frmMain
-        IO.File.Delete(IniFile())
+        IO.File.Delete(Get_IniFileName())
         strORCAIPAddress = "127.0.0.1" : strORCAPort = "5432" : strORCADBName = "orca"
         strORCAUser = "orca" : strORCAPassword = "orca" : intORCAKanjyaKeta = 5
         Put_Sys_ORCA2()

@@ -3,7 +3,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub First_start_asks_for_the_ORCA_settings_saves_them_and_connects_with_them_and_a_bad_digit_count_saves_nothing()
-        IO.File.Delete(IniFile())
+        IO.File.Delete(Get_IniFileName())
         Dim f As New frmMain
         Dim asked = Answering(Sub() f.Show(), Press("試用"), Press("OK"),
                               Sub(d)
@@ -34,9 +34,9 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub An_address_where_no_database_answers_ends_in_the_load_message_and_the_program_runs_on()
-        IO.File.Delete(IniFile())
-        WritePrivateProfileString("ORCA", "IPAddress", "127.0.0.1", IniFile())
-        WritePrivateProfileString("ORCA", "Port", "1", IniFile())
+        IO.File.Delete(Get_IniFileName())
+        WritePrivateProfileString("ORCA", "IPAddress", "127.0.0.1", Get_IniFileName())
+        WritePrivateProfileString("ORCA", "Port", "1", Get_IniFileName())
         Dim f As New frmMain
         Dim shown = Answering(Sub() f.Show(), Press("試用"), Press("OK"))
         Using f
