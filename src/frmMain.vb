@@ -523,7 +523,6 @@ Public Class frmMain
         Dim strWFROM5 As String = ""
         Dim strWWhere As String = ""
         Dim strWOrder As String = ""
-        Dim strWSYM As String = ""
         Dim strWSDY2 As String = ""
         Dim strWDay1 As String : strWDay1 = ""
 
@@ -601,7 +600,6 @@ Public Class frmMain
 
         Dim intWCount As Integer = 0
         Dim intWRowCount As Integer = 0
-        Dim intRet As Integer = 0
         Dim intWRow As Integer = 0
         Dim strWSTRECD As String = "00"
         Dim strWDayOrUserMark As String = ""
@@ -692,11 +690,8 @@ Public Class frmMain
         Dim w_Buf As String = ""
         Dim strBuf As String = ""
         Dim intW As Integer
-        Dim intWWRow As Integer = 0
         Dim intWRowCount As Integer = 0
         Dim intWLine As Integer = 0
-        Dim strWField As String = ""
-        Dim intWKensu As Integer = 0
 
 
         Try
@@ -796,13 +791,8 @@ Public Class frmMain
 
         Dim intRet As Integer = 0
         Dim intW As Integer
-        Dim intWWRow As Integer = 0
         Dim intWRowCount As Integer = 0
-        Dim intWLine As Integer = 0
         Dim strWSyohou As String = ""
-        Dim strWKigou As String = ""
-        Dim intWDaySu As Integer = 0
-        Dim intWDayMax As Integer = 0
         Dim w_dBuf As Decimal
         Dim strWDoctorCode As String = ""
         Dim strKey1 As String = ""
@@ -831,7 +821,6 @@ Public Class frmMain
 
             If NpgsqlDataRdr IsNot Nothing AndAlso NpgsqlDataRdr.HasRows Then
                 intWRowCount = -1
-                intWLine = 0
 
                 Do Until NpgsqlDataRdr.Read = False
 
