@@ -281,14 +281,15 @@ Public Class frmMain
     Private Sub cmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSearch.Click
         '患者検索する
 
-        Dim strWName1() As String
-        Dim strWName2 As String = ""
-        Dim strWName3 As String = ""
-        Dim strWName4 As String = ""
+        Dim strWByoto() As String
+        Dim strWWherePtnum As String = ""
+        Dim strWWhereByoto As String = ""
+        Dim strWFrom As String = ""
+        Dim strWWhere As String = ""
         Dim strWWSQL As String
         Dim strWGroupBy As String = ""
         Dim strWOrder As String = ""
-        Dim strWSYM As String
+        Dim strWSelect As String
         Dim strWYM As String
         Dim intWDay As Integer
         Dim intW As Integer : intW = 0
@@ -302,38 +303,38 @@ Public Class frmMain
 
         intWSearch = 1
 
-        strWName2 = ""
+        strWWherePtnum = ""
         If txtSCode.Text.Length > 0 Then
             If txtSCode.Text.Length = intORCAKanjyaKeta Then
-                strWName2 = " AND tbl_ptnum.ptnum='" & txtSCode.Text.Replace("'", "''") & "'"
+                strWWherePtnum = " AND tbl_ptnum.ptnum='" & txtSCode.Text.Replace("'", "''") & "'"
             Else
-                strWName2 = " AND tbl_ptnum.ptnum='" & Create_OrcaKanjyaCode(txtSCode.Text.Replace("'", "''")) & "'"
+                strWWherePtnum = " AND tbl_ptnum.ptnum='" & Create_OrcaKanjyaCode(txtSCode.Text.Replace("'", "''")) & "'"
             End If
         End If
 
-        strWName3 = ""
+        strWWhereByoto = ""
         If cmbSByoto.Text.Length > 0 Then
-            strWName1 = cmbSByoto.Text.Split("-"c)
-            strWName3 = " AND tbl_ptnyuinrrk.btunum='" & strWName1(0).Replace("'", "''") & "'"
+            strWByoto = cmbSByoto.Text.Split("-"c)
+            strWWhereByoto = " AND tbl_ptnyuinrrk.btunum='" & strWByoto(0).Replace("'", "''") & "'"
         End If
 
         strWYM = txtSDay1.Text.Replace("/", "").Substring(0, 6)
         intWDay = Integer.Parse(txtSDay1.Text.Substring(8, 2))
         strWDay1 = intWDay.ToString
 
-        strWSYM = "SELECT tbl_ptnum.ptnum, tbl_ptnum.ptid, tbl_ptinf.kananame, tbl_ptinf.name,tbl_ptinf.sex," & _
+        strWSelect = "SELECT tbl_ptnum.ptnum, tbl_ptnum.ptid, tbl_ptinf.kananame, tbl_ptinf.name,tbl_ptinf.sex," & _
                  " tbl_ptinf.birthday, tbl_ptnyuinrrk.btunum, tbl_ptnyuinrrk.brmnum, tbl_ptnyuinrrk.nyuinymd," & _
                  " tbl_ptnyuinrrk.taiinymd"
 
-        strWName4 = " FROM tbl_ptnyuinrrk INNER JOIN ((tbl_ptinf INNER JOIN (tbl_ptnum INNER JOIN tbl_sryact ON tbl_ptnum.ptid" & _
+        strWFrom = " FROM tbl_ptnyuinrrk INNER JOIN ((tbl_ptinf INNER JOIN (tbl_ptnum INNER JOIN tbl_sryact ON tbl_ptnum.ptid" & _
         " = tbl_sryact.ptid) ON tbl_ptinf.ptid = tbl_ptnum.ptid) INNER JOIN tbl_sryacct_main" & _
         " ON (tbl_sryact.zainum = tbl_sryacct_main.zainum) AND (tbl_sryact.sryym =" & _
         " tbl_sryacct_main.sryym) AND (tbl_sryact.hospnum = tbl_sryacct_main.hospnum) AND" & _
         " (tbl_sryact.nyugaikbn = tbl_sryacct_main.nyugaikbn) AND (tbl_sryact.ptid = tbl_sryacct_main.ptid)) ON tbl_ptnyuinrrk.ptid = tbl_ptinf.ptid"
 
-        strWName1 = New String(4) {" WHERE (tbl_sryact.srykbn='21' Or tbl_sryact.srykbn='22' Or tbl_sryact.srykbn='23') AND tbl_ptnyuinrrk.taiinymd='99999999' AND tbl_ptnyuinrrk.tenstuymd='99999999' AND tbl_sryact.sryym='", strWYM, "' AND tbl_sryacct_main.day_", strWDay1, ">0"}
+        strWWhere = " WHERE (tbl_sryact.srykbn='21' Or tbl_sryact.srykbn='22' Or tbl_sryact.srykbn='23') AND tbl_ptnyuinrrk.taiinymd='99999999' AND tbl_ptnyuinrrk.tenstuymd='99999999' AND tbl_sryact.sryym='" & strWYM & "' AND tbl_sryacct_main.day_" & strWDay1 & ">0"
 
-        strWWSQL = strWSYM & strWName4 & String.Concat(strWName1) & strWName2 & strWName3 & strWGroupBy & strWOrder
+        strWWSQL = strWSelect & strWFrom & strWWhere & strWWherePtnum & strWWhereByoto & strWGroupBy & strWOrder
 
         intW = Set_Data(strWWSQL)
         '-----------------------------------------------------------------------------
