@@ -44,7 +44,7 @@ Public Class frmMain
         Dim strSyoho2 As String = ""
         Dim strSyoho3 As String = ""
         Dim strSyoho4 As String = ""
-        Dim intWDNen As Integer = 0
+        Dim intWSyohoRow As Integer = 0
 
         Try
 
@@ -62,7 +62,7 @@ Public Class frmMain
             strSyoho2 = strPrintDataCell(12).Substring(0, 1)
             strSyoho3 = strPrintDataCell(13).Substring(0, 1)
             strSyoho4 = strPrintDataCell(14).Substring(0, 1)
-            intWDNen = Integer.Parse(strPrintDataCell(11).Substring(1, 2))
+            intWSyohoRow = Integer.Parse(strPrintDataCell(11).Substring(1, 2))
 
             With dgvData
                 Dim intWRowIndex As Integer = .CurrentCellAddress.Y
@@ -118,7 +118,7 @@ Public Class frmMain
                         intWLine = 1
                     End If
 
-                    intWRowCount = intWDNen + intWLine - 1
+                    intWRowCount = intWSyohoRow + intWLine - 1
                     .Cell(strSyoho1 & intWRowCount.ToString).Value = strSyohoData1(intWCount)
                     .Cell(strSyoho2 & intWRowCount.ToString).Value = strSyohoData2(intWCount)
                     .Cell(strSyoho3 & intWRowCount.ToString).Value = strSyohoData3(intWCount)
@@ -160,7 +160,7 @@ Public Class frmMain
         Dim strSyoho2 As String = ""
         Dim strSyoho3 As String = ""
         Dim strSyoho4 As String = ""
-        Dim intWDNen As Integer = 0
+        Dim intWSyohoRow As Integer = 0
 
         Try
 
@@ -183,7 +183,7 @@ Public Class frmMain
             strSyoho2 = strPrintDataCell(12).Substring(0, 1)
             strSyoho3 = strPrintDataCell(13).Substring(0, 1)
             strSyoho4 = strPrintDataCell(14).Substring(0, 1)
-            intWDNen = Integer.Parse(strPrintDataCell(11).Substring(1, 2))
+            intWSyohoRow = Integer.Parse(strPrintDataCell(11).Substring(1, 2))
 
             intWRowCount = dgvData.Rows.Count - 1
 
@@ -244,7 +244,7 @@ Public Class frmMain
                             intWLine = 1
                         End If
 
-                        intWRowCount = intWDNen + intWLine - 1
+                        intWRowCount = intWSyohoRow + intWLine - 1
                         .Cell(strSyoho1 & intWRowCount.ToString).Value = strSyohoData1(intWCount)
                         .Cell(strSyoho2 & intWRowCount.ToString).Value = strSyohoData2(intWCount)
                         .Cell(strSyoho3 & intWRowCount.ToString).Value = strSyohoData3(intWCount)
@@ -602,8 +602,8 @@ Public Class frmMain
         Dim intWCount As Integer = 0
         Dim intWRowCount As Integer = 0
         Dim intWRow As Integer = 0
-        Dim strWSTRECD As String = "00"
-        Dim strWDayOrUserMark As String = ""
+        Dim strWZainum As String = "00"
+        Dim strWKaisu As String = ""
 
         Try
 
@@ -630,7 +630,7 @@ Public Class frmMain
 
                         strWDoctorCode = .Rows(intWRow).Cells(8).Value.ToString.Trim
 
-                        If strWSTRECD = .Rows(intWRow).Cells(1).Value Then
+                        If strWZainum = .Rows(intWRow).Cells(1).Value Then
 
                             strSyohoData1(intSyohoDataCount) = ""
 
@@ -648,10 +648,10 @@ Public Class frmMain
 
                             If intWRow <> 0 Then
                                 intSyohoDataCount = intSyohoDataCount + 1
-                                strSyohoData4(intSyohoDataCount - 2) = "×" & strWDayOrUserMark
+                                strSyohoData4(intSyohoDataCount - 2) = "×" & strWKaisu
                             End If
 
-                            strWSTRECD = .Rows(intWRow).Cells(1).Value
+                            strWZainum = .Rows(intWRow).Cells(1).Value
 
                             strSyohoData1(intSyohoDataCount) = "＊"
 
@@ -667,11 +667,11 @@ Public Class frmMain
 
                         End If
 
-                        strWDayOrUserMark = .Rows(intWRow).Cells(6).Value.ToString.Trim
+                        strWKaisu = .Rows(intWRow).Cells(6).Value.ToString.Trim
 
                     Next
 
-                    strSyohoData4(intSyohoDataCount) = "×" & strWDayOrUserMark
+                    strSyohoData4(intSyohoDataCount) = "×" & strWKaisu
 
                 End If
             End With
@@ -797,7 +797,7 @@ Public Class frmMain
         Dim w_dBuf As Decimal
         Dim strWDoctorCode As String = ""
         Dim strKey1 As String = ""
-        Dim strWZyostai As String = """"
+        Dim strWYakuhinName As String = ""
 
 
         Try
@@ -848,16 +848,16 @@ Public Class frmMain
                         .Item(2, intWRowCount).Value = NpgsqlDataRdr("srycd").ToString.Trim  'srycd
                         '薬品名
                         'name
-                        strWZyostai = ""
+                        strWYakuhinName = ""
                         If NpgsqlDataRdr("srycd").ToString.Trim = "810000001" Then
-                            strWZyostai = ORCA_Get_Comment2(NpgsqlDataRdr("ptid").ToString.Trim, "810000001", _
+                            strWYakuhinName = ORCA_Get_Comment2(NpgsqlDataRdr("ptid").ToString.Trim, "810000001", _
                                                    NpgsqlDataRdr("zainum").ToString.Trim, NpgsqlDataRdr("rennum").ToString.Trim, _
                                                    NpgsqlDataRdr("hospnum").ToString.Trim)
                         Else
-                            strWZyostai = NpgsqlDataRdr("name").ToString.Trim
+                            strWYakuhinName = NpgsqlDataRdr("name").ToString.Trim
                         End If
 
-                        .Item(3, intWRowCount).Value = strWZyostai  '薬剤名称
+                        .Item(3, intWRowCount).Value = strWYakuhinName  '薬剤名称
 
                         '数量
                         w_dBuf = Decimal.Parse(NpgsqlDataRdr("DSuryo").ToString)
