@@ -685,7 +685,7 @@ Public Class frmMain
     End Function
 
     Private Function Set_Data(ByVal strWWSQL As String) As Integer
-        '3-1.処方日の患者一覧をset
+        '処方日の患者一覧をset
 
         Dim intRet As Integer = 0
         Dim w_Buf As String = ""
