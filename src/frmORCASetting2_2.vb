@@ -19,7 +19,7 @@ Public Class frmORCASetting2_2
         strORCADBName = txtDBName.Text.Trim
         strORCAUser = txtUser.Text.Trim
         strORCAPassword = txtPassword.Text
-        intORCAKanjyaKeta = Integer.Parse(txtKanjyaKeta.Text)
+        intORCAKanjyaKeta = iRet
 
         iRet = Put_Sys_ORCA2()
 

@@ -36,8 +36,8 @@ Public Class frmOption
         strPrintDataCell(13) = txtCell13.Text
         strPrintDataCell(14) = txtCell14.Text
 
-        ' The line count was checked at the top, so Integer.Parse takes it.
-        intSyohoLine = Integer.Parse(txtSyohoLine.Text)
+        ' The line count as read by the check at the top.
+        intSyohoLine = iRet
 
         ' Each from-unit at index n pairs with the to-unit at the same n in strTaniConvert2, so
         ' both arrays keep 1 to 10 in step.
